@@ -5,7 +5,7 @@ using System.Linq;
 
 namespace Zennodex.Extensions
 {
-    public static class EnumerableExtensions
+    public static partial class EnumerableExtensions
     {
         public static Image ToImage(this IEnumerable<byte> source)
         {

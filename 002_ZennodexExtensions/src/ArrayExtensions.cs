@@ -5,7 +5,7 @@ namespace Zennodex.Extensions
     public static class ArrayExtensions
     {
 
-        public static void ShiftLeft<T>(T[] source)
+        public static void ShiftLeft<T>(this T[] source)
         {
             ShiftLeft(source, 1);
         }
@@ -15,7 +15,7 @@ namespace Zennodex.Extensions
         /// count, or an array of fewer than two elements, leaves the array unchanged. Example:
         /// [a,b,c,d,e] with count 7 becomes count 2, giving [c,d,e,a,b].
         /// </summary>
-        public static void ShiftLeft<T>(T[] source, int count)
+        public static void ShiftLeft<T>(this T[] source, int count)
         {
             int maxIndex = source.Length;
             if (maxIndex > 1)
@@ -53,7 +53,7 @@ namespace Zennodex.Extensions
             }
         }
 
-        public static void ShiftRight<T>(T[] source)
+        public static void ShiftRight<T>(this T[] source)
         {
             ShiftRight(source, 1);
         }
@@ -62,7 +62,7 @@ namespace Zennodex.Extensions
         /// Rotating right by count equals rotating left by length minus count. Example: [a,b,c,d,e]
         /// with count 2 gives [d,e,a,b,c]. A negative count leaves the array unchanged.
         /// </summary>
-        public static void ShiftRight<T>(T[] source, int count)
+        public static void ShiftRight<T>(this T[] source, int count)
         {
             int maxIndex = source.Length;
             if (maxIndex > 1)
@@ -99,7 +99,7 @@ namespace Zennodex.Extensions
         /// Any index outside the bounds, including past the end, wraps to the first element. An
         /// empty array still throws on the read, and int.MaxValue throws OverflowException.
         /// </summary>
-        public static T GetNext<T>(T[] source, ref int index)
+        public static T GetNext<T>(this T[] source, ref int index)
         {
             index = checked(index + 1);
             if (index < source.GetLowerBound(0) | index > source.GetUpperBound(0))
@@ -111,7 +111,7 @@ namespace Zennodex.Extensions
         /// Any index outside the bounds wraps to the last element. An empty array throws on the
         /// read.
         /// </summary>
-        public static T GetPrevious<T>(T[] source, ref int index)
+        public static T GetPrevious<T>(this T[] source, ref int index)
         {
             index = checked(index - 1);
             if (index < source.GetLowerBound(0) | index > source.GetUpperBound(0))

@@ -4,17 +4,17 @@ using System.Linq;
 using Microsoft.VisualBasic;
 namespace Zennodex.Extensions
 {
-    public static class EnumerableExtensions
+    public static partial class EnumerableExtensions
     {
         private static Random rng;
 
-        public static IEnumerable<T> Randomize<T>(IEnumerable<T> source)
+        public static IEnumerable<T> Randomize<T>(this IEnumerable<T> source)
         {
             EnsureRandomInitialized();
             return Randomize(source, rng);
         }
 
-        public static IEnumerable<T> Randomize<T>(IEnumerable<T> source, Random random)
+        public static IEnumerable<T> Randomize<T>(this IEnumerable<T> source, Random random)
         {
             // Ordering is deferred, so each enumeration draws new values from random and yields a
             // different order.

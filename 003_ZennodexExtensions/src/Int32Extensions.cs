@@ -7,7 +7,7 @@ namespace Zennodex.Extensions
     public static class Int32Extensions
     {
         // Returns the factorial of the input `Integer` value.  For example, the factorial of 1 is 1, 2*1 = 2, 3*2*1 = 6
-        public static int Factorial(int source)
+        public static int Factorial(this int source)
         {
             // Throws ArgumentOutOfRangeException for negatives, so callers get a clear range error
             // rather than a silent 1.
@@ -30,7 +30,7 @@ namespace Zennodex.Extensions
 
 
         // Returns the triangular number of the input `Integer` value.  For example, the triangular of 1 is 1, 1+2 = 3, 1+2+3 = 6
-        public static int Triangular(int source)
+        public static int Triangular(this int source)
         {
             if (source < 0)
                 throw new ArgumentOutOfRangeException(nameof(source), "Value cannot be negative.");
@@ -48,27 +48,27 @@ namespace Zennodex.Extensions
 
 
         // Returns the percentage of the source value as annother value.asked for. In other words, "What percentage of value is source?"
-        public static double AsPercentageOf(int source, int value)
+        public static double AsPercentageOf(this int source, int value)
         {
             // Both ints are widened to double before dividing, so 1 of 3 gives 33.33... rather
             // than an integer-truncated 0.
             return DoubleExtensions.AsPercentageOf(Convert.ToDouble(source), Convert.ToDouble(value));
         }
 
-        public static double AsPercentageOf(int source, double value)
+        public static double AsPercentageOf(this int source, double value)
         {
             return DoubleExtensions.AsPercentageOf(Convert.ToDouble(source), value);
         }
 
 
         // Returns the given percentage of a value. In other words, "What is source percent of value?"
-        public static double PercentOf(int source, int value)
+        public static double PercentOf(this int source, int value)
         {
             // For example, 15 percent of 80 is 15 * 80 / 100 = 12.
             return DoubleExtensions.PercentOf(Convert.ToDouble(source), Convert.ToDouble(value));
         }
 
-        public static double PercentOf(int source, double value)
+        public static double PercentOf(this int source, double value)
         {
             return DoubleExtensions.PercentOf(Convert.ToDouble(source), value);
         }
