@@ -108,9 +108,31 @@ Public Class Form1
 
     Private Sub enumerableRandomizeMoveUpButton_Click(sender As Object, e As EventArgs) Handles enumerableRandomizeMoveUpButton.Click
 
+        MoveSelectedItem(-1)
+
     End Sub
 
     Private Sub enumerableRandomizeMoveDownButton_Click(sender As Object, e As EventArgs) Handles enumerableRandomizeMoveDownButton.Click
+
+        MoveSelectedItem(1)
+
+    End Sub
+
+    Private Sub MoveSelectedItem(offset As Integer)
+
+        Dim index As Integer = enumerableRandomizeItemsListBox.SelectedIndex
+        Dim newIndex As Integer = index + offset
+
+        If index >= 0 AndAlso newIndex >= 0 AndAlso newIndex < enumerableRandomizeItemsListBox.Items.Count Then
+
+            Dim item As Object = enumerableRandomizeItemsListBox.SelectedItem
+
+            enumerableRandomizeItemsListBox.Items.RemoveAt(index)
+            enumerableRandomizeItemsListBox.Items.Insert(newIndex, item)
+            ' Selecting the moved item again raises SelectedIndexChanged, which sets the buttons.
+            enumerableRandomizeItemsListBox.SelectedIndex = newIndex
+
+        End If
 
     End Sub
 
