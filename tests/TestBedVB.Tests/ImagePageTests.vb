@@ -1,0 +1,34 @@
+Public Class ImagePageTests
+    Inherits FormTestBase
+
+    Public Sub New()
+        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".png")
+        ShowPage("imageTabPage")
+        Using bitmap As New Bitmap(30, 20)
+            bitmap.Save(path, ImageFormat.Png)
+        End Using
+        ' As the Load button does; the picture box loads the file in the background.
+        Dim source As PictureBox = Find(Of PictureBox)("imageSourcePictureBox")
+        Dim loaded As Boolean
+        AddHandler source.LoadCompleted, Sub() loaded = True
+        source.ImageLocation = path
+        Dim timeout As Date = Date.Now.AddSeconds(10)
+        While Not loaded AndAlso Date.Now < timeout
+            Application.DoEvents()
+        End While
+        File.Delete(path)
+    End Sub
+
+    <Theory>
+    <InlineData("imageCopyButton", "Png")>
+    <InlineData("imageCopyBitmapButton", "Bmp")>
+    <InlineData("imageCopyJpegButton", "Jpeg")>
+    Public Sub CopyPutsTheSamePictureInTheDestination(buttonName As String, formatName As String)
+        Click(buttonName)
+
+        Dim copy As Image = Find(Of PictureBox)("imageDestinationPictureBox").Image
+        Assert.Equal(New Size(30, 20), copy.Size)
+        Assert.Equal(formatName, New ImageFormatConverter().ConvertToString(copy.RawFormat))
+    End Sub
+
+End Class
