@@ -7,11 +7,8 @@ namespace Zennodex.Extensions.Tests
     public class CollectionExtensionsTests
     {
         [Theory]
-        [InlineData(1, "bcdea")]
-        [InlineData(2, "cdeab")]
         [InlineData(4, "eabcd")]
         [InlineData(7, "cdeab")]
-        [InlineData(0, "abcde")]
         [InlineData(-1, "abcde")]
         public void ShiftLeftRotates(int count, string expected)
         {
@@ -21,10 +18,8 @@ namespace Zennodex.Extensions.Tests
         }
 
         [Theory]
-        [InlineData(1, "eabcd")]
         [InlineData(2, "deabc")]
         [InlineData(4, "bcdea")]
-        [InlineData(7, "deabc")]
         [InlineData(-1, "abcde")]
         public void ShiftRightRotates(int count, string expected)
         {

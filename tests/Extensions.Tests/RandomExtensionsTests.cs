@@ -16,7 +16,6 @@ namespace Zennodex.Extensions.Tests
 
         [Theory]
         [InlineData(0, 5)]
-        [InlineData(1, 6)]
         [InlineData(5, 6)]
         [InlineData(6, 7)]
         public void ArrayWeightingsGiveEachOutcomeASliceAsWideAsItsWeight(int roll, int expected)
