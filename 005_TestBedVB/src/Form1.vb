@@ -480,7 +480,7 @@ Public Class Form1
 
         Dim weightingInteger As Integer
 
-        If e.ColumnIndex = WeightingColumn.Index AndAlso Not String.IsNullOrEmpty(TryCast(e.FormattedValue, String)) AndAlso (Not Integer.TryParse(e.FormattedValue.ToString(), weightingInteger) OrElse weightingInteger < 0) Then
+        If e.ColumnIndex = WeightingColumn.Index AndAlso Not String.IsNullOrEmpty(Convert.ToString(e.FormattedValue)) AndAlso (Not Integer.TryParse(e.FormattedValue.ToString(), weightingInteger) OrElse weightingInteger < 0) Then
 
             e.Cancel = True
             MessageBox.Show("Please enter a non-negative integer.", "Invalid Weighting", MessageBoxButtons.OK, MessageBoxIcon.Error)
