@@ -185,6 +185,9 @@ Public Class Form1
 
     Private Sub imageCopyButton_Click(sender As Object, e As EventArgs) Handles imageCopyButton.Click
 
+        ' Before a file is loaded the source has no image, and there is nothing to copy.
+        If imageSourcePictureBox.Image Is Nothing Then Exit Sub
+
         ' The destination owns the image built by ToImage, so the previous copy is disposed before
         ' it is replaced.
         imageDestinationPictureBox.Image?.Dispose()
@@ -194,12 +197,18 @@ Public Class Form1
 
     Private Sub imageCopyBitmapButton_Click(sender As Object, e As EventArgs) Handles imageCopyBitmapButton.Click
 
+        ' Before a file is loaded the source has no image, and there is nothing to copy.
+        If imageSourcePictureBox.Image Is Nothing Then Exit Sub
+
         imageDestinationPictureBox.Image?.Dispose()
         imageDestinationPictureBox.Image = imageSourcePictureBox.Image.ToBytes(ImageFormat.Bmp).ToImage()
 
     End Sub
 
     Private Sub imageCopyJpegButton_Click(sender As Object, e As EventArgs) Handles imageCopyJpegButton.Click
+
+        ' Before a file is loaded the source has no image, and there is nothing to copy.
+        If imageSourcePictureBox.Image Is Nothing Then Exit Sub
 
         imageDestinationPictureBox.Image?.Dispose()
         imageDestinationPictureBox.Image = imageSourcePictureBox.Image.ToBytes(ImageFormat.Jpeg).ToImage()
@@ -259,7 +268,7 @@ Public Class Form1
             Dim weightingUnconverted As Object = row.Cells(WeightingColumn.Index).Value
             Dim weighting As Integer? = Nothing
 
-            If weightingUnconverted IsNot Nothing Then
+            If Not String.IsNullOrEmpty(Convert.ToString(weightingUnconverted)) Then
 
                 weighting = CInt(weightingUnconverted)
 
@@ -420,8 +429,10 @@ Public Class Form1
 
     Private Sub randomGenerateButton_Click(sender As Object, e As EventArgs) Handles randomGenerateButton.Click
 
-        ' Counts are keyed by the grid's values. The grid must match the current min and max,
-        ' which Refresh ensures. A drawn number with no row makes the increment below throw.
+        ' Counts are keyed by the grid's values. Refreshing first makes the rows match the current
+        ' min and max, so every drawn number has a row.
+        RefreshRandomWeightings()
+
         Dim occurrences As Dictionary(Of Integer, Integer) = randomDataGridView.Rows.Cast _
                                                             (Of DataGridViewRow)() _
                                                             .ToDictionary(Of Integer, Integer) _
@@ -429,7 +440,7 @@ Public Class Form1
         Dim partialWeightings As Dictionary(Of Integer, Integer?) = randomDataGridView.Rows.Cast _
                                                             (Of DataGridViewRow)() _
                                                             .ToDictionary(Of Integer, Integer?) _
-                                                            (Function(row As DataGridViewRow) CInt(row.Cells(ValueColumn.Index).Value), Function(row As DataGridViewRow) If(row.Cells(WeightingColumn.Index).Value Is Nothing, CType(Nothing, Integer?), CInt(row.Cells(WeightingColumn.Index).Value)))
+                                                            (Function(row As DataGridViewRow) CInt(row.Cells(ValueColumn.Index).Value), Function(row As DataGridViewRow) If(String.IsNullOrEmpty(Convert.ToString(row.Cells(WeightingColumn.Index).Value)), CType(Nothing, Integer?), CInt(row.Cells(WeightingColumn.Index).Value)))
         Dim useMinValue As Boolean = randomMinValueCheckBox.Checked
         Dim minValue As Integer = CInt(randomMinValueSpinner.Value)
         ' Passed as an exclusive upper bound, so the spinner's own value can still be drawn.

@@ -2,8 +2,11 @@ Public Class ImagePageTests
     Inherits FormTestBase
 
     Public Sub New()
-        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".png")
         ShowPage("imageTabPage")
+    End Sub
+
+    Private Sub LoadSource()
+        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".png")
         Using bitmap As New Bitmap(30, 20)
             bitmap.Save(path, ImageFormat.Png)
         End Using
@@ -24,11 +27,21 @@ Public Class ImagePageTests
     <InlineData("imageCopyBitmapButton", "Bmp")>
     <InlineData("imageCopyJpegButton", "Jpeg")>
     Public Sub CopyPutsTheSamePictureInTheDestination(buttonName As String, formatName As String)
+        LoadSource()
         Click(buttonName)
 
         Dim copy As Image = Find(Of PictureBox)("imageDestinationPictureBox").Image
         Assert.Equal(New Size(30, 20), copy.Size)
         Assert.Equal(formatName, New ImageFormatConverter().ConvertToString(copy.RawFormat))
+    End Sub
+
+    <Fact>
+    Public Sub CopyBeforeLoadLeavesTheDestinationEmpty()
+        Click("imageCopyButton")
+        Click("imageCopyBitmapButton")
+        Click("imageCopyJpegButton")
+
+        Assert.Null(Find(Of PictureBox)("imageDestinationPictureBox").Image)
     End Sub
 
 End Class

@@ -29,6 +29,8 @@ Public Class RandomPageTests
     <Fact>
     Public Sub RefreshRebuildsTheRowsKeepingWeightings()
         Cell(5, "WeightingColumn").Value = Nothing
+        ' A cell cleared by editing holds an empty string.
+        Cell(6, "WeightingColumn").Value = String.Empty
         Find(Of NumericUpDown)("randomMinValueSpinner").Value = 3
         Find(Of NumericUpDown)("randomMaxValueSpinner").Value = 12
         SetDefaultWeighting(2)
@@ -37,10 +39,11 @@ Public Class RandomPageTests
         Assert.Equal(Enumerable.Range(3, 10), grid.Rows.Cast(Of DataGridViewRow)().Select(Function(row) CInt(row.Cells("ValueColumn").Value)))
         Assert.Equal(4, Cell(4, "WeightingColumn").Value)
         Assert.Null(Cell(5, "WeightingColumn").Value)
+        Assert.Null(Cell(6, "WeightingColumn").Value)
         Assert.Equal(2, Cell(12, "WeightingColumn").Value)
-        ' 3 + 4 + 6 + ... + 10 with 2 for the blank, 11 and 12.
-        Assert.Equal(200.0 / 53, CDbl(Cell(5, "WeightingPercentColumn").Value), 9)
-        Assert.Equal(1000.0 / 53, CDbl(Cell(10, "WeightingPercentColumn").Value), 9)
+        ' 3 + 4 + 7 + ... + 10 with 2 for the two blanks, 11 and 12.
+        Assert.Equal(200.0 / 49, CDbl(Cell(5, "WeightingPercentColumn").Value), 9)
+        Assert.Equal(1000.0 / 49, CDbl(Cell(10, "WeightingPercentColumn").Value), 9)
     End Sub
 
     <Theory>
@@ -59,6 +62,7 @@ Public Class RandomPageTests
         Cell(first, "WeightingColumn").Value = 0
         If withBlank Then
             Cell(4, "WeightingColumn").Value = Nothing
+            Cell(5, "WeightingColumn").Value = String.Empty
         End If
         Click("randomGenerateButton")
 
@@ -69,6 +73,15 @@ Public Class RandomPageTests
         For Each row As DataGridViewRow In rows
             Assert.InRange(CDbl(row.Cells("OccurrencesPercentColumn").Value) - CDbl(row.Cells("WeightingPercentColumn").Value), -0.5, 0.5)
         Next
+    End Sub
+
+    <Fact>
+    Public Sub GenerateWithoutRefreshDrawsFromTheSpinnersRange()
+        Find(Of NumericUpDown)("randomMaxValueSpinner").Value = 12
+        Click("randomGenerateButton")
+
+        Assert.Equal(12, grid.Rows.Count)
+        Assert.Equal(1000000, grid.Rows.Cast(Of DataGridViewRow)().Sum(Function(row) CInt(row.Cells("OccurrencesColumn").Value)))
     End Sub
 
 End Class
