@@ -59,12 +59,14 @@ namespace Zennodex.Extensions
             // than another polygon.
             if (vertices.Length != 3) { throw new ArgumentException("Exactly three vertices must be provided.", nameof(vertices)); }
 
-            var path = new GraphicsPath();
-            path.AddLines(vertices);
-            // Closing joins the last vertex back to the first; without it the outline would show
-            // only two sides.
-            path.CloseFigure();
-            source.DrawPath(pen, path);
+            using (var path = new GraphicsPath())
+            {
+                path.AddLines(vertices);
+                // Closing joins the last vertex back to the first; without it the outline would show
+                // only two sides.
+                path.CloseFigure();
+                source.DrawPath(pen, path);
+            }
         }
 
         /// <summary>
@@ -75,10 +77,12 @@ namespace Zennodex.Extensions
             // Any length other than three is rejected before a path is built.
             if (vertices.Length != 3) { throw new ArgumentException("Exactly three vertices must be provided.", nameof(vertices)); }
 
-            var path = new GraphicsPath();
-            path.AddLines(vertices);
-            path.CloseFigure();
-            source.DrawPath(pen, path);
+            using (var path = new GraphicsPath())
+            {
+                path.AddLines(vertices);
+                path.CloseFigure();
+                source.DrawPath(pen, path);
+            }
         }
 
         /// <summary>
@@ -89,10 +93,12 @@ namespace Zennodex.Extensions
             if (vertices.Length != 3) { throw new ArgumentException("Exactly three vertices must be provided.", nameof(vertices)); }
 
             // Filling also needs a closed figure so the fill region is the triangle.
-            var path = new GraphicsPath();
-            path.AddLines(vertices);
-            path.CloseFigure();
-            source.FillPath(brush, path);
+            using (var path = new GraphicsPath())
+            {
+                path.AddLines(vertices);
+                path.CloseFigure();
+                source.FillPath(brush, path);
+            }
         }
 
         /// <summary>
@@ -102,10 +108,12 @@ namespace Zennodex.Extensions
         {
             if (vertices.Length != 3) { throw new ArgumentException("Exactly three vertices must be provided.", nameof(vertices)); }
 
-            var path = new GraphicsPath();
-            path.AddLines(vertices);
-            path.CloseFigure();
-            source.FillPath(brush, path);
+            using (var path = new GraphicsPath())
+            {
+                path.AddLines(vertices);
+                path.CloseFigure();
+                source.FillPath(brush, path);
+            }
         }
     }
 }
