@@ -77,7 +77,7 @@ namespace Zennodex.Extensions
 
             // With an empty range there is nothing to choose, so no random number is drawn and
             // minValue is returned.
-            if (minValue == maxValue || minValue == (checked(maxValue + 1))) {
+            if (minValue == maxValue || minValue == (unchecked(maxValue + 1))) {
                 result = minValue;
             } else {
                 // roll lies in [0, total), and each outcome owns a slice of that interval as wide
