@@ -1,5 +1,5 @@
 using System;
-using Microsoft.VisualBasic;
+
 namespace Zennodex.Extensions
 {
     public static class ArrayExtensions
@@ -17,37 +17,37 @@ namespace Zennodex.Extensions
         /// </summary>
         public static void ShiftLeft<T>(this T[] source, int count)
         {
-            int maxIndex = source.Length;
-            if (maxIndex > 1)
+            int length = source.Length;
+            if (length > 1)
             {
-                count %= maxIndex;
+                count %= length;
                 if (count > 0)
                 {
                     int leftStart = 0;
                     int leftEnd = count - 1;
                     int rightStart = count;
                     int rightEnd = source.GetUpperBound(0);
-                    int rightMax = maxIndex - count;
+                    int rightLength = length - count;
                     // The buffer holds whichever side is smaller. This branch saves the first
                     // count elements, slides the rest to the front, then appends the saved ones.
-                    if (rightStart <= rightMax)
+                    if (rightStart <= rightLength)
                     {
-                        var tempValues = new T[rightStart - 1 + 1];
+                        var tempValues = new T[rightStart];
                         Array.Copy(source, tempValues, rightStart);
                         for (int rightIndex = rightStart, leftIndex = 0; rightIndex <= rightEnd; rightIndex++, leftIndex++)
                             source[leftIndex] = source[rightIndex];
-                        Array.Copy(tempValues, 0, source, maxIndex - rightStart, rightStart);
+                        Array.Copy(tempValues, 0, source, length - rightStart, rightStart);
                     }
                     else
                     {
-                        var tempValues = new T[rightMax - 1 + 1];
-                        Array.Copy(source, rightStart, tempValues, 0, rightMax);
+                        var tempValues = new T[rightLength];
+                        Array.Copy(source, rightStart, tempValues, 0, rightLength);
                         // Copying from the back toward the front keeps elements from being
                         // overwritten before they are moved. The saved tail then goes to the
                         // front.
-                        for (int rightIndex = leftEnd, leftIndex = rightEnd; rightIndex >= leftStart; rightIndex += -1, leftIndex += -1)
+                        for (int rightIndex = leftEnd, leftIndex = rightEnd; rightIndex >= leftStart; rightIndex--, leftIndex--)
                             source[leftIndex] = source[rightIndex];
-                        Array.Copy(tempValues, source, rightMax);
+                        Array.Copy(tempValues, source, rightLength);
                     }
                 }
             }
@@ -64,32 +64,32 @@ namespace Zennodex.Extensions
         /// </summary>
         public static void ShiftRight<T>(this T[] source, int count)
         {
-            int maxIndex = source.Length;
-            if (maxIndex > 1)
+            int length = source.Length;
+            if (length > 1)
             {
-                count %= maxIndex;
+                count %= length;
                 if (count > 0)
                 {
                     int leftStart = 0;
-                    int leftEnd = maxIndex - count - 1;
-                    int rightStart = maxIndex - count;
-                    int rightMax = source.GetUpperBound(0);
-                    int rightMin = count;
-                    if (rightStart <= rightMin)
+                    int leftEnd = length - count - 1;
+                    int rightStart = length - count;
+                    int rightEnd = source.GetUpperBound(0);
+                    int rightLength = count;
+                    if (rightStart <= rightLength)
                     {
-                        var tempValues = new T[rightStart - 1 + 1];
+                        var tempValues = new T[rightStart];
                         Array.Copy(source, tempValues, rightStart);
-                        for (int rightIndex = rightStart, leftIndex = 0; rightIndex <= rightMax; rightIndex++, leftIndex++)
+                        for (int rightIndex = rightStart, leftIndex = 0; rightIndex <= rightEnd; rightIndex++, leftIndex++)
                             source[leftIndex] = source[rightIndex];
-                        Array.Copy(tempValues, 0, source, maxIndex - rightStart, rightStart);
+                        Array.Copy(tempValues, 0, source, length - rightStart, rightStart);
                     }
                     else
                     {
-                        var tempValues = new T[rightMin - 1 + 1];
-                        Array.Copy(source, rightStart, tempValues, 0, rightMin);
-                        for (int rightIndex = leftEnd, leftIndex = rightMax; rightIndex >= leftStart; rightIndex += -1, leftIndex += -1)
+                        var tempValues = new T[rightLength];
+                        Array.Copy(source, rightStart, tempValues, 0, rightLength);
+                        for (int rightIndex = leftEnd, leftIndex = rightEnd; rightIndex >= leftStart; rightIndex--, leftIndex--)
                             source[leftIndex] = source[rightIndex];
-                        Array.Copy(tempValues, source, rightMin);
+                        Array.Copy(tempValues, source, rightLength);
                     }
                 }
             }
