@@ -1,7 +1,7 @@
 using System;
 using System.Collections.Generic;
 using System.Linq;
-using Microsoft.VisualBasic;
+
 namespace Zennodex.Extensions
 {
     public static partial class EnumerableExtensions
