@@ -6,12 +6,12 @@ namespace Zennodex.Extensions
         {
             // Throws DivideByZeroException when value is zero, e.g. source 25, value 200 gives
             // 12.5.
-            return decimal.Divide(decimal.Multiply((decimal)100.0f, source), value);
+            return decimal.Divide(decimal.Multiply(100m, source), value);
         }
 
         public static decimal PercentOf(this decimal source, decimal value)
         {
-            return decimal.Divide(decimal.Multiply(source, value), (decimal)100.0f);
+            return decimal.Divide(decimal.Multiply(source, value), 100m);
         }
     }
 }

@@ -13,7 +13,7 @@ namespace Zennodex.Extensions
             return Math.Abs(source - value) <= tolerance;
         }
 
-        // Returns the percentage of the source value as annother value.asked for. In other words, "What percentage of value is source?"
+        // Returns the percentage of the source value as another value. In other words, "What percentage of value is source?"
         public static double AsPercentageOf(this double source, double value)
         {
             // Dividing by zero yields Infinity or NaN instead of throwing; e.g. 25 of 200 gives

@@ -47,17 +47,17 @@ namespace Zennodex.Extensions
         }
 
 
-        // Returns the percentage of the source value as annother value.asked for. In other words, "What percentage of value is source?"
+        // Returns the percentage of the source value as another value. In other words, "What percentage of value is source?"
         public static double AsPercentageOf(this int source, int value)
         {
             // Both ints are widened to double before dividing, so 1 of 3 gives 33.33... rather
             // than an integer-truncated 0.
-            return DoubleExtensions.AsPercentageOf(Convert.ToDouble(source), Convert.ToDouble(value));
+            return DoubleExtensions.AsPercentageOf(source, value);
         }
 
         public static double AsPercentageOf(this int source, double value)
         {
-            return DoubleExtensions.AsPercentageOf(Convert.ToDouble(source), value);
+            return DoubleExtensions.AsPercentageOf(source, value);
         }
 
 
@@ -65,12 +65,12 @@ namespace Zennodex.Extensions
         public static double PercentOf(this int source, int value)
         {
             // For example, 15 percent of 80 is 15 * 80 / 100 = 12.
-            return DoubleExtensions.PercentOf(Convert.ToDouble(source), Convert.ToDouble(value));
+            return DoubleExtensions.PercentOf(source, value);
         }
 
         public static double PercentOf(this int source, double value)
         {
-            return DoubleExtensions.PercentOf(Convert.ToDouble(source), value);
+            return DoubleExtensions.PercentOf(source, value);
         }
     }
 }

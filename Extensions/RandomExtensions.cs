@@ -26,7 +26,7 @@ namespace Zennodex.Extensions
         /// <remarks>For example, if <paramref name="weightings"/>(2) = 5, then the value 2 would be generated five times more often than the value 0, or other values with a weighting of 1.</remarks>
         public static int NextWithWeighting(this Random source, int maxValue, int[] weightings)
         {
-            return (NextWithWeighting((Random)source, 0, maxValue, weightings));
+            return NextWithWeighting(source, 0, maxValue, weightings);
         }
 
         /// <summary>
