@@ -100,9 +100,8 @@ namespace Zennodex.Extensions
                 return new[] { source };
             var result = new List<string>() { LeftSubstring(source, length) };
             // Starts at length because the first piece was already added; the last piece may be
-            // shorter, e.g. "abcdefg" with length 3 gives "abc", "def", "g". The descending branch
-            // never runs, because length is known to be positive here.
-            for (int i = length, loopTo = itemCount - 1; length > 0 ? i <= loopTo : i >= loopTo; i += length)
+            // shorter, e.g. "abcdefg" with length 3 gives "abc", "def", "g".
+            for (int i = length; i < itemCount; i += length)
                 result.Add(MidSubstring(source, i, length));
             return result.ToArray();
         }
@@ -121,18 +120,16 @@ namespace Zennodex.Extensions
             {
                 // With no more characters than pieces, each character becomes its own piece, so
                 // fewer than count pieces come back; an empty source returns an empty array.
-                // Source is known to be non-null here.
-                return Array.ConvertAll(source != null ? source.ToCharArray() : null, ch => ch.ToString());
+                return Array.ConvertAll(source.ToCharArray(), ch => ch.ToString());
             }
             // Holds exactly count pieces, and the lengths below always add up to source.Length.
-            var result = new string[count - 1 + 1];
+            var result = new string[count];
             // Splits the length into count nearly equal parts: the first remainder pieces get one
             // extra character. For 10 characters and count 3, quotient is 3 and remainder 1,
             // giving lengths 4, 3, 3.
             int quotient = Math.DivRem(itemCount, count, out int remainder);
             int index = 0;
-            int diff = count - 1;
-            for (int i = 0, loopTo = diff; i <= loopTo; i++)
+            for (int i = 0; i < count; i++)
             {
                 int len = i < remainder ? quotient + 1 : quotient;
                 result[i] = source.Substring(index, len);
