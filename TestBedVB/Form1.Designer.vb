@@ -46,7 +46,7 @@ Partial Class Form1
         Me.dateTimeIsWeekDayDatePicker = New System.Windows.Forms.DateTimePicker()
         Me.enumerableTabPage = New System.Windows.Forms.TabPage()
         Me.enumerableRandomizeGroupBox = New System.Windows.Forms.GroupBox()
-        Me.enumerableRandmizeRandmizeButton = New System.Windows.Forms.Button()
+        Me.enumerableRandomizeRandomizeButton = New System.Windows.Forms.Button()
         Me.enumerableRandomizeMoveDownButton = New System.Windows.Forms.Button()
         Me.enumerableRandomizeMoveUpButton = New System.Windows.Forms.Button()
         Me.enumerableRandomizeDeleteButton = New System.Windows.Forms.Button()
@@ -98,7 +98,7 @@ Partial Class Form1
         Me.stringTitleCaseInputTextBox = New System.Windows.Forms.TextBox()
         Me.stringTitleCaseInputLabel = New System.Windows.Forms.Label()
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
-        Me.enumerableRandmizeSortButton = New System.Windows.Forms.Button()
+        Me.enumerableRandomizeSortButton = New System.Windows.Forms.Button()
         Me.mainTabControl.SuspendLayout()
         Me.dateTimeTabPage.SuspendLayout()
         Me.dateTimeAddWeekDaysGroupBox.SuspendLayout()
@@ -352,8 +352,8 @@ Partial Class Form1
         '
         'enumerableRandomizeGroupBox
         '
-        Me.enumerableRandomizeGroupBox.Controls.Add(Me.enumerableRandmizeSortButton)
-        Me.enumerableRandomizeGroupBox.Controls.Add(Me.enumerableRandmizeRandmizeButton)
+        Me.enumerableRandomizeGroupBox.Controls.Add(Me.enumerableRandomizeSortButton)
+        Me.enumerableRandomizeGroupBox.Controls.Add(Me.enumerableRandomizeRandomizeButton)
         Me.enumerableRandomizeGroupBox.Controls.Add(Me.enumerableRandomizeMoveDownButton)
         Me.enumerableRandomizeGroupBox.Controls.Add(Me.enumerableRandomizeMoveUpButton)
         Me.enumerableRandomizeGroupBox.Controls.Add(Me.enumerableRandomizeDeleteButton)
@@ -368,14 +368,14 @@ Partial Class Form1
         Me.enumerableRandomizeGroupBox.TabStop = False
         Me.enumerableRandomizeGroupBox.Text = "Randomize"
         '
-        'enumerableRandmizeRandmizeButton
+        'enumerableRandomizeRandomizeButton
         '
-        Me.enumerableRandmizeRandmizeButton.Location = New System.Drawing.Point(177, 189)
-        Me.enumerableRandmizeRandmizeButton.Name = "enumerableRandmizeRandmizeButton"
-        Me.enumerableRandmizeRandmizeButton.Size = New System.Drawing.Size(75, 23)
-        Me.enumerableRandmizeRandmizeButton.TabIndex = 7
-        Me.enumerableRandmizeRandmizeButton.Text = "&Randomize"
-        Me.enumerableRandmizeRandmizeButton.UseVisualStyleBackColor = True
+        Me.enumerableRandomizeRandomizeButton.Location = New System.Drawing.Point(177, 189)
+        Me.enumerableRandomizeRandomizeButton.Name = "enumerableRandomizeRandomizeButton"
+        Me.enumerableRandomizeRandomizeButton.Size = New System.Drawing.Size(75, 23)
+        Me.enumerableRandomizeRandomizeButton.TabIndex = 7
+        Me.enumerableRandomizeRandomizeButton.Text = "&Randomize"
+        Me.enumerableRandomizeRandomizeButton.UseVisualStyleBackColor = True
         '
         'enumerableRandomizeMoveDownButton
         '
@@ -852,14 +852,14 @@ Partial Class Form1
         Me.stringTitleCaseInputLabel.TabIndex = 0
         Me.stringTitleCaseInputLabel.Text = "Input:"
         '
-        'enumerableRandmizeSortButton
+        'enumerableRandomizeSortButton
         '
-        Me.enumerableRandmizeSortButton.Location = New System.Drawing.Point(177, 218)
-        Me.enumerableRandmizeSortButton.Name = "enumerableRandmizeSortButton"
-        Me.enumerableRandmizeSortButton.Size = New System.Drawing.Size(75, 23)
-        Me.enumerableRandmizeSortButton.TabIndex = 8
-        Me.enumerableRandmizeSortButton.Text = "Sort"
-        Me.enumerableRandmizeSortButton.UseVisualStyleBackColor = True
+        Me.enumerableRandomizeSortButton.Location = New System.Drawing.Point(177, 218)
+        Me.enumerableRandomizeSortButton.Name = "enumerableRandomizeSortButton"
+        Me.enumerableRandomizeSortButton.Size = New System.Drawing.Size(75, 23)
+        Me.enumerableRandomizeSortButton.TabIndex = 8
+        Me.enumerableRandomizeSortButton.Text = "Sort"
+        Me.enumerableRandomizeSortButton.UseVisualStyleBackColor = True
         '
         'Form1
         '
@@ -908,7 +908,7 @@ Partial Class Form1
     Friend WithEvents dataTabPage As TabPage
     Friend WithEvents dateTimeTabPage As TabPage
     Friend WithEvents enumerableTabPage As TabPage
-    Friend WithEvents enumerableRandmizeRandmizeButton As Button
+    Friend WithEvents enumerableRandomizeRandomizeButton As Button
     Friend WithEvents enumerableRandomizeItemsListBox As ListBox
     Friend WithEvents imageTabPage As TabPage
     Friend WithEvents randomTabPage As TabPage
@@ -979,5 +979,5 @@ Partial Class Form1
     Friend WithEvents enumerableRandomizeAddButton As Button
     Friend WithEvents enumerableRandomizeItemTextBox As TextBox
     Friend WithEvents enumerableRandomizeItemsLabel As Label
-    Friend WithEvents enumerableRandmizeSortButton As Button
+    Friend WithEvents enumerableRandomizeSortButton As Button
 End Class

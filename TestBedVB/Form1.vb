@@ -27,7 +27,7 @@ Public Class Form1
 
 #Region "IsWeekDay"
 
-    Private Sub isWeekDayDatePicker_ValueChanged(sender As Object, e As EventArgs) Handles dateTimeIsWeekDayDatePicker.ValueChanged
+    Private Sub dateTimeIsWeekDayDatePicker_ValueChanged(sender As Object, e As EventArgs) Handles dateTimeIsWeekDayDatePicker.ValueChanged
 
         dateTimeIsWeekDayCheckBox.Checked = dateTimeIsWeekDayDatePicker.Value.IsWeekDay()
 
@@ -37,7 +37,7 @@ Public Class Form1
 
 #Region "AddWeekDays"
 
-    Private Sub initialDatePicker_ValueChanged(sender As Object, e As EventArgs) Handles dateTimeAddWeekDaysInitialDatePicker.ValueChanged
+    Private Sub dateTimeAddWeekDaysInitialDatePicker_ValueChanged(sender As Object, e As EventArgs) Handles dateTimeAddWeekDaysInitialDatePicker.ValueChanged
 
         UpdateFinalDate()
 
@@ -136,7 +136,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub enumerableRandmizeRandmizeButton_Click(sender As Object, e As EventArgs) Handles enumerableRandmizeRandmizeButton.Click
+    Private Sub enumerableRandomizeRandomizeButton_Click(sender As Object, e As EventArgs) Handles enumerableRandomizeRandomizeButton.Click
 
         ' ToArray copies the items before Clear, so the shuffled sequence does not read from a
         ' list that has just been emptied. Cast(Of String) holds because every item added is a
@@ -148,7 +148,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub enumerableRandmizeSortButton_Click(sender As Object, e As EventArgs) Handles enumerableRandmizeSortButton.Click
+    Private Sub enumerableRandomizeSortButton_Click(sender As Object, e As EventArgs) Handles enumerableRandomizeSortButton.Click
 
 
         ' Array.Sort compares strings by the current culture, so the order is alphabetical ("Ten"

@@ -63,13 +63,13 @@ Public Class EnumerablePageTests
     <Fact>
     Public Sub RandomizeKeepsTheSameItems()
         Dim before As String() = ItemTexts()
-        Click("enumerableRandmizeRandmizeButton")
+        Click("enumerableRandomizeRandomizeButton")
         Assert.Equal(before.OrderBy(Function(s) s), ItemTexts().OrderBy(Function(s) s))
     End Sub
 
     <Fact>
     Public Sub SortOrdersAlphabetically()
-        Click("enumerableRandmizeSortButton")
+        Click("enumerableRandomizeSortButton")
         Assert.Equal({"Eight", "Five", "Four", "Nine", "One", "Seven", "Six", "Ten", "Three", "Two"}, ItemTexts())
     End Sub
 
