@@ -246,7 +246,6 @@ Public Class Form1
 
         Dim minValue As Integer = CInt(randomMinValueSpinner.Value)
         Dim maxValue As Integer = CInt(randomMaxValueSpinner.Value)
-        Dim rangeLength As Integer = maxValue - minValue + 1
         ' The value type is nullable so a blank weighting cell stays blank instead of showing the
         ' default.
         Dim rangeValues As Dictionary(Of Integer, Integer?) = New Dictionary(Of Integer, Integer?)()
