@@ -181,18 +181,18 @@ namespace Zennodex.Extensions
             // The minValue slot is added before the loop so that an empty range still produces a
             // one-element array. Its weight must then be non-zero, or the array overload throws on
             // a zero total.
-            var weightingArr = new List<int>() { weightings.TryGetValue(minValue, out weighting) ? weighting : defaultWeighting };
+            var weightingList = new List<int>() { weightings.TryGetValue(minValue, out weighting) ? weighting : defaultWeighting };
 
             // Fills slots minValue + 1 to maxValue - 1 in order, so that index i of the array
             // corresponds to outcome minValue + i. checked(minValue + 1) throws OverflowException
             // when minValue is Int32.MaxValue.
             for (var i = checked(minValue + 1); i <= checked(maxValue - 1); i++) {
-                weightingArr.Add(weightings.TryGetValue(i, out weighting) ? weighting : defaultWeighting);
+                weightingList.Add(weightings.TryGetValue(i, out weighting) ? weighting : defaultWeighting);
             }
 
             // Range, sign and sum validation of the resulting weights is left to the array
             // overload.
-            return NextWithWeighting(source, minValue, maxValue, weightingArr.ToArray());
+            return NextWithWeighting(source, minValue, maxValue, weightingList.ToArray());
         }
     }
 }
